@@ -89,17 +89,17 @@ Public Class Tab_Abirity
                     abirityList2.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbirityTextBox2.Text
                     flg = True
                 End If
-            Case "AbiritySpellTextBox"
+            Case "AbiritySpellText"
                 If Not abiritySpellList.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbiritySpellText.Text Then
                     abiritySpellList.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbiritySpellText.Text
                     flg = True
                 End If
-            Case "AbirityHelpTextBox1"
+            Case "AbirityHelpText1"
                 If Not abirityHelpList1.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbirityHelpText1.Text Then
                     abirityHelpList1.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbirityHelpText1.Text
                     flg = True
                 End If
-            Case "AbirityHelpTextBox2"
+            Case "AbirityHelpText2"
                 If Not abirityHelpList2.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbirityHelpText2.Text Then
                     abirityHelpList2.list(Form1.AbirityListBox.SelectedIndex).param = Form1.AbirityHelpText2.Text
                     flg = True
