@@ -292,7 +292,7 @@ Module LibCharConvert
                         i = i + 6
                     End If
                     If c(i + 1) = "R" Then
-                        buf = "E4 "
+                        buf = "F4 "
                         i = i + 2
                     End If
                 End If
