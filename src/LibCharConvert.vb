@@ -268,30 +268,26 @@ Module LibCharConvert
                     Next
                 Next
             End If
-            ' Tags are recognised by the character after "<" only, and the closing ">" is skipped
-            ' without being checked. Each i = i + 2 lands on ">", and the loop increment then
-            ' passes it.
+            ' Tags are recognised by the character after "<" only, one tag at each "<", and the
+            ' closing ">" is skipped without being checked. Each i = i + 2 lands on ">", and the
+            ' loop increment then passes it.
             If buf = "" Then
                 If c(i) = "<" Then
                     If c(i + 1) = "M" Then
                         buf = "E0 "
                         i = i + 2
-                    End If
-                    If c(i + 1) = "U" Then
+                    ElseIf c(i + 1) = "U" Then
                         buf = "E1 "
                         i = i + 2
-                    End If
-                    If c(i + 1) = "E" Then
+                    ElseIf c(i + 1) = "E" Then
                         buf = "E2 "
                         i = i + 2
-                    End If
                     ' "<F>[xx]" is seven characters. The two hex digits sit at i + 4 and i + 5,
                     ' and i + 6 lands on "]".
-                    If c(i + 1) = "F" Then
+                    ElseIf c(i + 1) = "F" Then
                         buf = "E3 " & c(i + 4) & c(i + 5) & " "
                         i = i + 6
-                    End If
-                    If c(i + 1) = "R" Then
+                    ElseIf c(i + 1) = "R" Then
                         buf = "F4 "
                         i = i + 2
                     End If

@@ -19,6 +19,8 @@ Public Class RuleTests
     Public Sub CharDeconvEncodesTagsAndLineBreaksAndReportsWhatItCannot()
         Using disc As New Disc(False)
             Assert.Equal("0A E0 E1 E2 E3 1A F4 F8 D1 00 DA 0D FE", charDeconv("A<M><U><E><F>[1A]<R>" & vbCrLf & "ム脚"))
+            ' A letter after a tag is text, not another tag.
+            Assert.Equal({"E0 1B 3B FE", "E0 1E 3B FE", "E2 0F 3B FE"}, {charDeconv("<M>Rx"), charDeconv("<M>Ux"), charDeconv("<E>Fx")})
             Assert.Empty(disc.Messages)
             Assert.Equal("0A 0B FE", charDeconv("A€B"))
             Assert.Equal({"文字を変換できませんでした。" & vbCrLf & "変換できなかった文字[€]"}, disc.Messages)
