@@ -355,10 +355,10 @@ Module LibCharConvert
                 ' 253, the largest distance the 4-bit count and c can hold. With base 254, c
                 ' always stays below FE.
                 For k = vAddr - 5 To vAddr - 4063 Step -1
-                    ' A match may not reach the current output position or include the entry's
-                    ' terminator. It stops at 35 bytes, the longest length lead F3 can express (3
-                    ' × 8 + 7 + 4).
-                    Do While k + cnt < vAddr
+                    ' A match must end before the current entry's start, as resBuf gets this
+                    ' entry's bytes only after SKIP, and may not include the entry's terminator.
+                    ' It stops at 35 bytes, the longest length lead F3 can express (3 × 8 + 7 + 4).
+                    Do While k + cnt < data.list(i).getStartAddressDbl
                         If param.Length - 1 > j + cnt Then
                             If param(j + cnt) = ToStringHex(resBuf(k + cnt)) Then
                                 cnt = cnt + 1

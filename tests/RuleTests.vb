@@ -44,17 +44,23 @@ Public Class RuleTests
     <Fact>
     Public Sub CharDeconv2PacksARunOfFourOrMoreIntoABackReference()
         Using disc As New Disc(False)
-            Dim file(5022) As Byte
-            For Each e In {(5000, "ABCDEFGH"), (5009, "ABCDEFGH"), (5018, "ABCZ")}
-                Disc.Codes(e.Item2).CopyTo(file, e.Item1)
-                file(e.Item1 + e.Item2.Length) = &HFE
+            ' "0" is code 00: a run of them matches only bytes that lie before its own entry.
+            Dim texts = {"ABCDEFGH", "ABCDEFGH", "ABCZ", "STUVW10000", "X0000"}
+            Dim file = Enumerable.Repeat(CByte(&HFE), 5040).ToArray()
+            Dim at = 5000
+            For Each entry In texts
+                Disc.Codes(entry).CopyTo(file, at)
+                at += entry.Length + 1
             Next
             IO.File.WriteAllBytes(disc.Path & "\T.BIN", file)
             Dim data As New ClsData
-            data.setAll(disc.Path, "\T.BIN", "1388", "139F")
+            data.setAll(disc.Path, "\T.BIN", "1388", "13B0")
             data = reculcList(data, True, False)
-            Assert.Equal({"0A 0B 0C 0D 0E 0F 10 11 FE", "F0 80 09 FE", "0A 0B 0C 23 FE"}, data.list.Select(Function(e) e.getParamHexStr))
-            Assert.Equal("ABCDEFGH", charConv(data.list(1), file))
+            Assert.Equal({"0A 0B 0C 0D 0E 0F 10 11 FE", "F0 80 09 FE", "0A 0B 0C 23 FE", "1C 1D 1E 1F 20 01 00 00 00 00 FE", "21 F0 00 06 FE"}, data.list.Select(Function(e) e.getParamHexStr))
+            For Each e In data.list
+                e.getParamHexStrSplit.Select(Function(h) Convert.ToByte(h, 16)).ToArray().CopyTo(file, CInt(e.getStartAddressDbl))
+            Next
+            Assert.Equal(texts, data.list.Select(Function(e) charConv(e, file)))
         End Using
     End Sub
 
