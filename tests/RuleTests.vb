@@ -58,7 +58,7 @@ Public Class RuleTests
             data = reculcList(data, True, False)
             Assert.Equal({"0A 0B 0C 0D 0E 0F 10 11 FE", "F0 80 09 FE", "0A 0B 0C 23 FE", "1C 1D 1E 1F 20 01 00 00 00 00 FE", "21 F0 00 06 FE"}, data.list.Select(Function(e) e.getParamHexStr))
             For Each e In data.list
-                e.getParamHexStrSplit.Select(Function(h) Convert.ToByte(h, 16)).ToArray().CopyTo(file, CInt(e.getStartAddressDbl))
+                e.getParamHexStrSplit.Select(AddressOf ToByteHex).ToArray().CopyTo(file, CInt(e.getStartAddressDbl))
             Next
             Assert.Equal(texts, data.list.Select(Function(e) charConv(e, file)))
         End Using
