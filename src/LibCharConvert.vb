@@ -114,12 +114,11 @@ Module LibCharConvert
                     str = "<M>"
                 Case "E1"
                     str = "<U>"
-                ' E2 consumes one following byte, which does not appear in the text.
+                ' E2's and E3's operand bytes are kept as hex inside brackets, e.g. "<E>[05]" and
+                ' "<F>[1A]". charDeconv reads the two digits back from this exact form.
                 Case "E2"
-                    str = "<E>"
+                    str = "<E>[" & param(i + 1) & "]"
                     i = i + 1
-                ' E3's operand byte is kept as hex inside brackets, e.g. "<F>[1A]". charDeconv
-                ' reads the two digits back from this exact form.
                 Case "E3"
                     str = "<F>[" & param(i + 1) & "]"
                     i = i + 1
@@ -270,21 +269,21 @@ Module LibCharConvert
             End If
             ' Tags are recognised by the character after "<" only, one tag at each "<", and the
             ' closing ">" is skipped without being checked. Each i = i + 2 lands on ">", and the
-            ' loop increment then passes it.
+            ' loop increment then passes it. A tag cut short by the end of the text is not read.
             If buf = "" Then
-                If c(i) = "<" Then
+                If c(i) = "<" And i + 2 < c.Length Then
                     If c(i + 1) = "M" Then
                         buf = "E0 "
                         i = i + 2
                     ElseIf c(i + 1) = "U" Then
                         buf = "E1 "
                         i = i + 2
-                    ElseIf c(i + 1) = "E" Then
-                        buf = "E2 "
-                        i = i + 2
-                    ' "<F>[xx]" is seven characters. The two hex digits sit at i + 4 and i + 5,
-                    ' and i + 6 lands on "]".
-                    ElseIf c(i + 1) = "F" Then
+                    ' "<E>[xx]" and "<F>[xx]" are seven characters. The two hex digits sit at i + 4
+                    ' and i + 5, and i + 6 lands on "]".
+                    ElseIf c(i + 1) = "E" And i + 6 < c.Length Then
+                        buf = "E2 " & c(i + 4) & c(i + 5) & " "
+                        i = i + 6
+                    ElseIf c(i + 1) = "F" And i + 6 < c.Length Then
                         buf = "E3 " & c(i + 4) & c(i + 5) & " "
                         i = i + 6
                     ElseIf c(i + 1) = "R" Then
@@ -351,10 +350,10 @@ Module LibCharConvert
                 ' Output offset of param(j): the entry start plus j, less the bytes saved so far
                 ' by earlier references in this entry.
                 Dim vAddr As Double = data.list(i).getStartAddressDbl + j - ftCnt
-                ' Sources are searched from 5 to 4063 bytes back, nearest first. 4063 = 15 × 254 +
-                ' 253, the largest distance the 4-bit count and c can hold. With base 254, c
-                ' always stays below FE.
-                For k = vAddr - 5 To vAddr - 4063 Step -1
+                ' Sources are searched from 5 to 4063 bytes back, nearest first, and not before
+                ' the file's start. 4063 = 15 × 254 + 253, the largest distance the 4-bit count
+                ' and c can hold. With base 254, c always stays below FE.
+                For k = vAddr - 5 To Math.Max(vAddr - 4063, 0) Step -1
                     ' A match must end before the current entry's start, as resBuf gets this
                     ' entry's bytes only after SKIP, and may not include the entry's terminator.
                     ' It stops at 35 bytes, the longest length lead F3 can express (3 × 8 + 7 + 4).

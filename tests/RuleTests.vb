@@ -12,18 +12,19 @@ Public Class RuleTests
         entry.setStartAddress(300.0)
         ' F0 C1 2E copies 10 bytes from 300 bytes before itself.
         entry.setParamHex("F0 C1 2E 0A D1 00 DA 0D F8 E0 E1 E2 05 E3 1A F4 FE")
-        Assert.Equal("ABCDEFGHIJAム脚" & vbCrLf & "<M><U><E><F>[1A]<R>", charConv(entry, buf))
+        Assert.Equal("ABCDEFGHIJAム脚" & vbCrLf & "<M><U><E>[05]<F>[1A]<R>", charConv(entry, buf))
     End Sub
 
     <Fact>
     Public Sub CharDeconvEncodesTagsAndLineBreaksAndReportsWhatItCannot()
         Using disc As New Disc(False)
-            Assert.Equal("0A E0 E1 E2 E3 1A F4 F8 D1 00 DA 0D FE", charDeconv("A<M><U><E><F>[1A]<R>" & vbCrLf & "ム脚"))
+            Assert.Equal("0A E0 E1 E2 05 E3 1A F4 F8 D1 00 DA 0D FE", charDeconv("A<M><U><E>[05]<F>[1A]<R>" & vbCrLf & "ム脚"))
             ' A letter after a tag is text, not another tag.
-            Assert.Equal({"E0 1B 3B FE", "E0 1E 3B FE", "E2 0F 3B FE"}, {charDeconv("<M>Rx"), charDeconv("<M>Ux"), charDeconv("<E>Fx")})
+            Assert.Equal({"E0 1B 3B FE", "E0 1E 3B FE", "E2 05 0F 3B FE"}, {charDeconv("<M>Rx"), charDeconv("<M>Ux"), charDeconv("<E>[05]Fx")})
             Assert.Empty(disc.Messages)
-            Assert.Equal("0A 0B FE", charDeconv("A€B"))
-            Assert.Equal({"文字を変換できませんでした。" & vbCrLf & "変換できなかった文字[€]"}, disc.Messages)
+            ' A tag cut short by the end of the text is reported character by character.
+            Assert.Equal({"0A 0B FE", "0A 16 FE", "0E FE", "0F FE"}, {charDeconv("A€B"), charDeconv("A<M"), charDeconv("<E>"), charDeconv("<F>")})
+            Assert.Equal({"€", "<", "<", ">", "<", ">"}.Select(Function(c) "文字を変換できませんでした。" & vbCrLf & "変換できなかった文字[" & c & "]"), disc.Messages)
         End Using
     End Sub
 
@@ -61,6 +62,11 @@ Public Class RuleTests
                 e.getParamHexStrSplit.Select(AddressOf ToByteHex).ToArray().CopyTo(file, CInt(e.getStartAddressDbl))
             Next
             Assert.Equal(texts, data.list.Select(Function(e) charConv(e, file)))
+            ' Near the file's start, sources are searched only back to byte 0.
+            IO.File.WriteAllBytes(disc.Path & "\S.BIN", {&H77, &HA, &HB, &HC, &HD, &HE, &HFE, &HA, &HB, &HC, &HD, &HE, &HFE})
+            Dim near As New ClsData
+            near.setAll(disc.Path, "\S.BIN", "1", "D")
+            Assert.Equal({"0A 0B 0C 0D 0E FE", "F0 20 06 FE"}, reculcList(near, True, False).list.Select(Function(e) e.getParamHexStr))
         End Using
     End Sub
 
