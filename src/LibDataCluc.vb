@@ -56,10 +56,14 @@ Module LibDataCluc
 
             createList = list
 
+        Catch ex As Exception When System.IO.File.Exists(path)
+
+            ' A file that is there but cannot be read or split is reported with the cause. Either
+            ' way the function then returns Nothing.
+            MsgBox(ex.Message & vbCrLf & path)
+
         Catch ex As Exception
 
-            ' Any failure lands here, not only a missing file, and the function then returns
-            ' Nothing.
             MsgBox("ファイルがありません。" & vbCrLf & path)
 
         End Try
@@ -116,6 +120,10 @@ Module LibDataCluc
             Next
 
             createList = list
+
+        Catch ex As Exception When System.IO.File.Exists(path)
+
+            MsgBox(ex.Message & vbCrLf & path)
 
         Catch ex As Exception
 
