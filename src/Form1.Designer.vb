@@ -131,7 +131,7 @@ Partial Class Form1
         Me.Label33 = New System.Windows.Forms.Label
         Me.Label34 = New System.Windows.Forms.Label
         Me.TextBox11 = New System.Windows.Forms.TextBox
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.バックアップ作成一括ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
@@ -167,7 +167,7 @@ Partial Class Form1
         '
         'ファイルToolStripMenuItem
         '
-        Me.ファイルToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.開くToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripMenuItem1, Me.バックアップ作成ToolStripMenuItem, Me.ToolStripSeparator2, Me.保存ToolStripMenuItem})
+        Me.ファイルToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.開くToolStripMenuItem, Me.ToolStripSeparator1, Me.バックアップ作成一括ToolStripMenuItem, Me.バックアップ作成ToolStripMenuItem, Me.ToolStripSeparator2, Me.保存ToolStripMenuItem})
         Me.ファイルToolStripMenuItem.Name = "ファイルToolStripMenuItem"
         Me.ファイルToolStripMenuItem.Size = New System.Drawing.Size(51, 20)
         Me.ファイルToolStripMenuItem.Text = "ファイル"
@@ -1233,11 +1233,11 @@ Partial Class Form1
         Me.TextBox11.Size = New System.Drawing.Size(227, 19)
         Me.TextBox11.TabIndex = 0
         '
-        'ToolStripMenuItem1
+        'バックアップ作成一括ToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(193, 22)
-        Me.ToolStripMenuItem1.Text = "バックアップ作成(一括)"
+        Me.バックアップ作成一括ToolStripMenuItem.Name = "バックアップ作成一括ToolStripMenuItem"
+        Me.バックアップ作成一括ToolStripMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.バックアップ作成一括ToolStripMenuItem.Text = "バックアップ作成(一括)"
         '
         'Form1
         '
@@ -1399,6 +1399,6 @@ Partial Class Form1
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents バックアップ作成ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents バックアップ作成一括ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 End Class

@@ -105,7 +105,7 @@ Public Class Form1
     End Sub
 #End Region
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バックアップ作成ToolStripMenuItem.Click
+    Private Sub バックアップ作成ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バックアップ作成ToolStripMenuItem.Click
         ' Backing up needs a folder to copy from, so the user is asked to pick one and nothing
         ' else runs.
         If folderPath = "" Then
@@ -224,7 +224,7 @@ Public Class Form1
     End Sub
 #End Region
 
-    Private Sub ToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub バックアップ作成一括ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バックアップ作成一括ToolStripMenuItem.Click
         If folderPath = "" Then
             MsgBox("ディスクコピーしたフォルダを選択してください。")
             Exit Sub

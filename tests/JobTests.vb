@@ -110,7 +110,7 @@ Public Class JobTests
     <Fact>
     Public Sub BackupOfAllTabsCopiesEveryFile()
         Using disc As New Disc()
-            disc.Open().ToolStripMenuItem1.PerformClick()
+            disc.Open().バックアップ作成一括ToolStripMenuItem.PerformClick()
             Dim files = Directory.GetFiles(disc.Path, "*", SearchOption.AllDirectories)
             Assert.Equal(20, files.Length)
             Assert.All(files.Where(Function(n) Not n.EndsWith(".bak")), Sub(n) Assert.Equal(IO.File.ReadAllBytes(n), IO.File.ReadAllBytes(n & ".bak")))
