@@ -32,7 +32,6 @@ Module LibCharConvert
         Dim addr As Double
         Dim ftAddr As Double
         Dim cnvStr As String
-        Dim tmp As Double
         Dim a, b, c As Integer
 
 
@@ -52,9 +51,8 @@ Module LibCharConvert
                 ' The source starts ftAddr bytes before the file offset of the lead byte itself
                 ' (entry start + i), so distances count encoded bytes, not decoded characters.
                 addr = data.getStartAddressDbl + i - ftAddr
-                tmp = addr + dtlen
                 cnvStr = ""
-                For j = addr To tmp - 1
+                For j = addr To addr + dtlen - 1
                     cnvStr = cnvStr & ToStringHex(buf(j)) & " "
                 Next
                 ' Drops the trailing space so Split yields no empty element.
@@ -315,8 +313,7 @@ Module LibCharConvert
     ''' Re-encodes every entry with back-references and lays the entries out back to back from the
     ''' first entry's start address, updating each entry's hex and addresses.
     ''' </summary>
-    Function charDeconv2(d As ClsData, flg As Boolean) As ClsData
-        Dim data As ClsData = d
+    Function charDeconv2(data As ClsData, flg As Boolean) As ClsData
         Dim buf As Byte() = readFile(data.getFolderPath & data.getFilePath)
 
         ' resBuf mirrors the encoded file as it is rebuilt, and back-references are searched in it
@@ -383,7 +380,7 @@ Module LibCharConvert
                         ' at distance 300 gives dtLen 0C, dotCnt 1 and dotLoc 2E, so the code is
                         ' F0 C1 2E.
                         Dim dtLen As String = ToStringHex2((cnt - 4) * 2)
-                        conV = "F" & CStr(dtLen.ToCharArray()(0)) & " " & CStr(dtLen.ToCharArray()(1)) & Hex(dotCnt) & " " & ToStringHex2(dotLoc)
+                        conV = "F" & dtLen.ToCharArray()(0) & " " & dtLen.ToCharArray()(1) & Hex(dotCnt) & " " & ToStringHex2(dotLoc)
                         ' With the loop increment this skips all cnt matched bytes.
                         j = j + cnt - 1
                         ' cnt input bytes became 3 output bytes, so later offsets move back by cnt

@@ -26,7 +26,6 @@ Module LibDataCluc
             Dim counter As Integer
             Dim str As String = ""
             Dim i As Double
-            Dim endFlg As Integer
 
             For i = beginAddress To endAddress - 1
 
@@ -38,8 +37,6 @@ Module LibDataCluc
                 End If
 
                 str = str & ToStringHex(buf(i))
-
-                If i = endAddress - 1 Then endFlg = 1
 
                 If ToStringHex(buf(i)) = "FE" Then
                     list(counter).setEndAddress(Hex(i))
@@ -92,7 +89,6 @@ Module LibDataCluc
             Dim counter As Integer
             Dim data As String = ""
             Dim i As Double
-            Dim endFlg As Integer
 
             For i = beginAddress To endAddress - 1
 
@@ -103,8 +99,6 @@ Module LibDataCluc
                 End If
 
                 data = data & ToStringHex(buf(i))
-
-                If i = endAddress - 1 Then endFlg = 1
 
                 If ToStringHex(buf(i)) = "FE" Or ToStringHex(buf(i)) = str Then
                     list(counter).setEndAddress(Hex(i))
@@ -139,7 +133,6 @@ Module LibDataCluc
     ''' </summary>
     Public Function reculcList(ByVal data As ClsData, ByVal flg As Boolean, ByVal flg2 As Boolean) As ClsData
 
-        Dim rData As ClsData = data
         Dim list() As ClsDataCommon = data.list
         Dim i As Integer
 
@@ -154,13 +147,13 @@ Module LibDataCluc
             list(i).setEndAddress(list(i).getStartAddressDbl + list(i).getParamHexStrSplit.Length - 1)
         Next
 
-        rData.setList(list)
+        data.setList(list)
 
         If flg = True Then
-            rData = charDeconv2(rData, flg2)
+            data = charDeconv2(data, flg2)
         End If
 
-        reculcList = rData
+        reculcList = data
 
     End Function
 

@@ -109,7 +109,7 @@ Module LibFile
         Next
 
         '最終アドレス
-        buf(j) = ToDoubleHex(moji(moji.Length - 1))
+        buf(j) = ToByteHex(moji(moji.Length - 1))
         j += 1
 
         '残り
